@@ -22,6 +22,8 @@ Public Class frm_Status
     ' Public Flag for the Progress Bar Update
     Public Shared Abort_Thread As Boolean = False
     Public Shared Ok2Upd As Boolean = True
+    ' Start of the current run, for the time taken
+    Private startTime As Date
 
 #Region "Form Specific Code"
 
@@ -169,6 +171,72 @@ Public Class frm_Status
             Me.ResumeLayout()
             Ok2Upd = True
         End If
+    End Sub
+    ''' <summary>
+    ''' Becoming visible starts a run from the program's own state: the found records, then the
+    ''' datasheets, then the writer, each on its own thread; hiding starts nothing.
+    ''' </summary>
+    Private Sub _frm_Status_VisChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+        If Not Me.Visible Then Exit Sub
+
+        Me.barProgress.ForeColor = SystemColors.HotTrack
+        Me.lblPercent.ForeColor = SystemColors.HotTrack
+        Dim Status As New StatusUpdateArgs
+        Status.Percentage = 0
+        Status.updButton = True
+        UpdateStatus(Status)
+
+        ProcessFound = New PrcParseFound(FormSettings.FoundText)
+        ProcessSheet = New PrcParseSheets(FormControl.txbInput.Text)
+        ProcessOutput = New PrcParseWrite(FormControl.OutFile)
+        AddHandler ProcessFound.RunProgress, AddressOf UpdateStatus
+        AddHandler ProcessSheet.RunProgress, AddressOf UpdateStatus
+        AddHandler ProcessOutput.RunProgress, AddressOf UpdateStatus
+        AddHandler ProcessFound.RunFinished, AddressOf RunStep
+        AddHandler ProcessSheet.RunFinished, AddressOf RunStep
+        AddHandler ProcessOutput.RunFinished, AddressOf RunStep
+
+        startTime = Now
+        RunStep(1)
+    End Sub
+    ''' <summary>
+    ''' Starts step nextStep on its own thread: 1 found records, 2 datasheets, 3 writer. Step 4 is
+    ''' the end of the run.
+    ''' </summary>
+    Private Sub RunStep(ByVal nextStep As Integer)
+        Select Case nextStep
+            Case 1
+                thread_ProcessFound = New Thread(Sub() RunGuarded(AddressOf ProcessFound.Execute))
+                thread_ProcessFound.Start()
+            Case 2
+                thread_ProcessSheet = New Thread(Sub() RunGuarded(AddressOf ProcessSheet.Execute))
+                thread_ProcessSheet.Start()
+            Case 3
+                thread_ProcessWrite = New Thread(Sub() RunGuarded(AddressOf ProcessOutput.Execute))
+                thread_ProcessWrite.Start()
+            Case 4
+                Dim Status As New StatusUpdateArgs
+                Status.updButton = True
+                Status.IsButtonClose = True
+                Status.updFormText = True
+                Status.updHeadText = True
+                Status.TitleLine = "Finished!"
+                Status.updTimeText = True
+                Status.TimeLine = "Time: " & GenerateTimeString(Now.Ticks - startTime.Ticks)
+                UpdateStatus(Status)
+        End Select
+    End Sub
+    ''' <summary>
+    ''' An exception inside a step is logged and shown on the window's thread; the interrupt sent by
+    ''' Cancel only ends the step.
+    ''' </summary>
+    Private Sub RunGuarded(ByVal stepRun As Action)
+        Try
+            stepRun()
+        Catch ex As ThreadInterruptedException
+        Catch ex As Exception
+            Me.Invoke(New Action(Sub() ErrorHand.CaughtException("", ex)))
+        End Try
     End Sub
 #End Region
 End Class

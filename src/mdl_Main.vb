@@ -158,8 +158,9 @@ Module mdl_Main
                 fnt = mdl_Main.fntSegoeI
             End If
 
-            ' Families(0) requires each collection to have loaded at least one font.
-            ctrl.Font = New Drawing.Font(fnt.Families(0), ctrl.Font.Size, ctrl.Font.Style, ctrl.Font.Unit)
+            ' Families(0) requires each collection to have loaded at least one font. The font is made
+            ' from the family's name: libgdiplus cannot measure a Font made from a private family.
+            ctrl.Font = New Drawing.Font(fnt.Families(0).Name, ctrl.Font.Size, ctrl.Font.Style, ctrl.Font.Unit)
 
             If ctrl.Controls.Count > 0 Then
                 ChangeFont(ctrl)
