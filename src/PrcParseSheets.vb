@@ -52,9 +52,11 @@ Partial Public Class PrcParseSheets
             RaiseEvent RunProgress(s)
         End If
 
-        ' Both lists are cleared first so a second run does not add to the results of the first.
+        ' Both lists and the current PID are cleared first so a second run does not add to, or
+        ' continue, the results of the first.
         GPXMain.WPT.Clear()
         PID_Sheet.Clear()
+        currentPID = ""
 
         Dim Reader As New System.IO.StreamReader(_ReadFile)
 

@@ -186,6 +186,8 @@ Public Class frm_Status
         Status.updButton = True
         UpdateStatus(Status)
 
+        ' Each run starts from a new GPX, so the bounds of an earlier run are not carried over.
+        GPXMain = New GPX
         ProcessFound = New PrcParseFound(FormSettings.FoundText)
         ProcessSheet = New PrcParseSheets(FormControl.txbInput.Text)
         ProcessOutput = New PrcParseWrite(FormControl.OutFile)

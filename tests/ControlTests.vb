@@ -2,8 +2,6 @@ Imports System.IO
 Imports System.Xml.Linq
 
 Public Class ControlTests
-    Private Shared ReadOnly SheetFile As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sheet.txt")
-
     <Fact>
     Public Sub ChoosingAnInputFillsTheGpxName()
         OnUi(Sub()

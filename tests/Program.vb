@@ -9,6 +9,7 @@ Imports System.Threading
 ''' </summary>
 Module Program
     Private ui As Thread
+    Public ReadOnly SheetFile As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "sheet.txt")
 
     Public Sub OnUi(ByVal work As Action)
         If ui Is Nothing Then
