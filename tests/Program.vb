@@ -3,6 +3,28 @@ Imports System.Threading
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
+''' The tests share the program's forms: they are closed on their own thread after the last test,
+''' before the test domain is unloaded.
+''' </summary>
+<CollectionDefinition("Program")>
+Public Class ProgramCollection
+    Implements ICollectionFixture(Of ProgramClose)
+End Class
+
+Public Class ProgramClose
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        OnUi(Sub()
+                 FormStatus.Dispose()
+                 FormSettings.Dispose()
+                 FormControl.Close()
+                 Application.ExitThread()
+             End Sub)
+    End Sub
+End Class
+
+''' <summary>
 ''' Starts the program as mdl_Main.main does before its message loop (the fonts, then the three
 ''' forms), on a thread of its own that runs the loop, so that the tests drive the forms as a
 ''' person would.

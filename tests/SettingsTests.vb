@@ -1,3 +1,4 @@
+<Collection("Program")>
 Public Class SettingsTests
     <Fact>
     Public Sub EachNodeShowsOnlyItsOwnPage()

@@ -1,6 +1,7 @@
 Imports System.IO
 Imports System.Xml.Linq
 
+<Collection("Program")>
 Public Class WriterTests
     <Fact>
     Public Sub GpxHoldsEachStationThenItsChildInBothFieldSets()
