@@ -171,12 +171,12 @@ Partial Public Class PrcParseSheets
             End Select
         Next
 
-        ' Stations left out by the found records or as destroyed / non-publishable.
+        ' Stations left out by the found records, or as non-publishable unless those are translated.
         Dim fp As New FoundPID
         If PID_Found.Contains(currentPID) Then fp = PID_Found(currentPID)
         If (fp.Found AndAlso My.Settings.outIgnFounds) OrElse (fp.DNF AndAlso My.Settings.outIgnNotFounds) OrElse _
             (fp.Destroyed AndAlso My.Settings.outIgnDestroyed) OrElse _
-            (Not My.Settings.inTransNonPub AndAlso (desRec IsNot Nothing OrElse Regex.IsMatch(tok.FullSheet, "NON-?PUBLISHABLE", RegexOptions.IgnoreCase))) Then
+            (Not My.Settings.inTransNonPub AndAlso Regex.IsMatch(tok.FullSheet, "NON-?PUBLISHABLE", RegexOptions.IgnoreCase)) Then
             Exit Sub
         End If
 

@@ -99,9 +99,9 @@ Public Class SheetTests
             If leaveOut Then
                 Assert.Equal({"XY0001"}, GPXMain.WPT.Cast(Of GPX_Waypoint).Select(Function(x) x.Name))
             Else
-                ' The destroyed and the non-publishable sheet are left out, and so not counted.
-                Assert.Equal({"KK1259", "AB1234"}, GPXMain.WPT.Cast(Of GPX_Waypoint).Select(Function(x) x.Name))
-                Assert.Equal({"1", "1", "0"}, Regex.Matches(line, "\\b (\d+)").Cast(Of Match).Select(Function(m) m.Groups(1).Value))
+                ' Only the non-publishable sheet is left out; the destroyed station stays and is counted.
+                Assert.Equal({"KK1259", "AB1234", "DE0001"}, GPXMain.WPT.Cast(Of GPX_Waypoint).Select(Function(x) x.Name))
+                Assert.Equal({"1", "1", "1"}, Regex.Matches(line, "\\b (\d+)").Cast(Of Match).Select(Function(m) m.Groups(1).Value))
                 Dim fnd As GPX_Wpt_GSK = GPXMain.WPT("KK1259").EXTGsak, dnf As GPX_Wpt_GSK = GPXMain.WPT("AB1234").EXTGsak
                 Assert.True(fnd._Flg_UserFound AndAlso dnf.DNF)
                 Assert.Equal({#6/20/2009#, #6/21/2009#}, {fnd.UserFound, dnf.DNFDate})
