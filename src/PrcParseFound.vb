@@ -124,10 +124,10 @@ Public Class PrcParseFound
                 ' latest value of its kind.
                 If PID_Found.Contains(LineTokens(0)) Then NewFound = CType(PID_Found(LineTokens(0)), FoundPID) Else NewFound.PID = LineTokens(0)
 
-                ' Lines whose date field does not parse are skipped entirely, neither added nor
-                ' updated.
+                ' Lines whose date field does not parse, or that have no status field, are skipped
+                ' entirely, neither added nor updated.
                 parseSucc = Date.TryParse(LineTokens(1), RecDate)
-                If parseSucc Then
+                If parseSucc AndAlso LineTokens.Length > 2 Then
                     ' Only "found", "notfound" and "destroyed" are recognised. Any other status
                     ' with a valid date still stores the record, so a new PID gets added with
                     ' every flag False.
@@ -176,18 +176,18 @@ Public Class PrcParseFound
                 NewFound.PID = InLines(intC).Substring(InLines(intC).IndexOf("http://www.geocaching.com/mark/details.aspx?PID=") + 48, 6)
                 ' If the URL starts past index 78, the date is on this line. Otherwise it is on
                 ' the previous line. Either way, the status text is looked for LineBack lines
-                ' earlier.
+                ' earlier. A line with no date cell, or with no line before it, gives no date.
                 If InLines(intC).IndexOf("http://www.geocaching.com/mark/details.aspx?PID=") - 78 > 0 Then
                     'Still on same line.
 
                     StartPos = InLines(intC).IndexOf("height=16>") + 10
                     EndPos = InLines(intC).IndexOf("</td>" & vbTab) - StartPos
-                    FoundNote = InLines(intC).Substring(StartPos, EndPos)
+                    If EndPos > 0 Then FoundNote = InLines(intC).Substring(StartPos, EndPos)
                     LineBack = 1
-                Else
+                ElseIf intC > 0 Then
                     StartPos = InLines(intC - 1).IndexOf("16>") + 3
                     EndPos = InLines(intC - 1).IndexOf("</td>") - StartPos
-                    FoundNote = InLines(intC - 1).Substring(StartPos, EndPos)
+                    If EndPos > 0 Then FoundNote = InLines(intC - 1).Substring(StartPos, EndPos)
                     LineBack = 2
                 End If
 
@@ -195,7 +195,8 @@ Public Class PrcParseFound
                 If PID_Found.Contains(NewFound.PID) Then NewFound = CType(PID_Found(NewFound.PID), FoundPID) Else NewFound.PID = NewFound.PID
 
                 parseSucc = Date.TryParse(FoundNote, RecDate)
-                If parseSucc Then
+                ' A date with no status line before it is skipped.
+                If parseSucc AndAlso intC >= LineBack Then
                     ' The first matching text wins, checked in the order Found it, Didn't find it,
                     ' Mark destroyed.
                     Select Case True

@@ -145,9 +145,11 @@ Partial Public Class PrcParseSheets
             If frm_Status.Abort_Thread Then
                 PID_Found.Clear()
                 GPXMain.WPT.Clear()
+                Reader.Close()
                 Exit Sub
             End If
         Loop
+        Reader.Close()
 
         ' The last sheet is never followed by a PID change, so it has to be processed here after
         ' the loop.
@@ -174,8 +176,6 @@ Partial Public Class PrcParseSheets
             GPXMain.WPT.Clear()
             Exit Sub
         End If
-
-        Reader.Close()
 
         RaiseEvent RunFinished(3)
 

@@ -126,7 +126,7 @@ Public Class PrcParseWrite
         If Not IsNothing(inWPT.EXTGround.Logs) Then
             For J = 1 To inWPT.EXTGround.Logs.Count
                 wpt_log = inWPT.EXTGround.Logs(J)
-                sLog = sLog & String.Format(My.Resources.res_Strings.gpxWptGCLog, wpt_log.ID, wpt_log.Time.ToString("yyyy-MM-ddTHH:mm:sszzz"), wpt_log.Type, wpt_log.FinderID, wpt_log.Finder, AddXMLTag(wpt_log.Text))
+                sLog = sLog & String.Format(My.Resources.res_Strings.gpxWptGCLog, wpt_log.ID, wpt_log.Time.ToString("yyyy-MM-ddTHH:mm:sszzz"), wpt_log.Type, wpt_log.FinderID, AddXMLTag(wpt_log.Finder), AddXMLTag(wpt_log.Text))
             Next
         End If
 
@@ -138,8 +138,8 @@ Public Class PrcParseWrite
         End If
 
         ' Arguments are positional against gpxWptGC, including the two literal "1" values. Only
-        ' free-text fields pass through AddXMLTag.
-        wpt_gc_string = String.Format(My.Resources.res_Strings.gpxWptGC, inWPT.EXTGround.ID, inWPT.EXTGround.Available, inWPT.EXTGround.Archived, AddXMLTag(inWPT.Desc), inWPT.EXTGround.Placed_By, inWPT.EXTGround.OwnerID, inWPT.EXTGround.Owner, inWPT.EXTGround.Type, inWPT.EXTGround.Container, "1", "1", inWPT.EXTGround.Country, inWPT.EXTGround.State, FormSettings.chkFilSht_HasHTML.Checked.ToString, AddXMLTag(inWPT.EXTGround.Short_Description), FormSettings.chkFilLng_HasHTML.Checked.ToString, AddXMLTag(inWPT.EXTGround.Long_Description), sLog, sAtt)
+        ' free-text fields and names, such as the agency USC&GS, pass through AddXMLTag.
+        wpt_gc_string = String.Format(My.Resources.res_Strings.gpxWptGC, inWPT.EXTGround.ID, inWPT.EXTGround.Available, inWPT.EXTGround.Archived, AddXMLTag(inWPT.Desc), AddXMLTag(inWPT.EXTGround.Placed_By), inWPT.EXTGround.OwnerID, AddXMLTag(inWPT.EXTGround.Owner), inWPT.EXTGround.Type, inWPT.EXTGround.Container, "1", "1", inWPT.EXTGround.Country, inWPT.EXTGround.State, FormSettings.chkFilSht_HasHTML.Checked.ToString, AddXMLTag(inWPT.EXTGround.Short_Description), FormSettings.chkFilLng_HasHTML.Checked.ToString, AddXMLTag(inWPT.EXTGround.Long_Description), sLog, sAtt)
 
         ' Date strings stay empty unless their flag is set, so an unset date is never formatted.
         If inWPT.EXTGsak._Flg_UserFound Then

@@ -123,10 +123,12 @@ Module mdl_Main
             fstream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(asmName & "." & FontResource(i))
             Dim fontBytes(CInt(fstream.Length)) As Byte
             fstream.Read(fontBytes, 0, Int(CInt(fstream.Length)))
+            fstream.Close()
 
             'Get Pointer to unmanaged memory
             'this is necessary because the private font collection is
-            'just a wrapper for GDI+ fonts.
+            'just a wrapper for GDI+ fonts. It reads this memory for as long as it lives,
+            'the life of the program, so the memory is never freed.
             Dim pointerToFont As IntPtr = Marshal.AllocHGlobal(Marshal.SizeOf(GetType(Byte)) * fontBytes.Length)
             Marshal.Copy(fontBytes, 0, pointerToFont, fontBytes.Length)
             fontProvider.AddMemoryFont(pointerToFont, fontBytes.Length)
@@ -136,7 +138,6 @@ Module mdl_Main
             ' cFonts is passed ByRef and receives the number of fonts added; it is not read
             ' afterwards.
             AddFontMemResourceEx(pointerToFont, fontBytes.Length, 0, cFonts)
-            Marshal.FreeHGlobal(pointerToFont)
         Next
 
         Return fontProvider

@@ -96,11 +96,11 @@ Module mdl_Strings
         Dim tmpspanTime As TimeSpan = New TimeSpan(TimeDiff)
         Dim tmpstrTime As String = tmpspanTime.ToString
         ' TimeSpan.ToString gives hh:mm:ss, or d.hh:mm:ss with days, plus .fffffff when there is a
-        ' fraction of a second. The padding keeps Substring(0, 10) in range.
+        ' fraction of a second. The padding keeps the Substring below in range.
         tmpstrTime &= "          "  'Add trailing spaces to prevent error with short timespan
-        ' Ten characters hold d.hh:mm:ss only for a one-digit day count; from 10 days on, the last
-        ' seconds digit is cut.
-        tmpstrTime = tmpstrTime.Substring(0, 10)     'Cut to 10 characters
+        ' Ten characters hold d.hh:mm:ss for a one-digit day count; each further day digit adds
+        ' one.
+        tmpstrTime = tmpstrTime.Substring(0, 9 + tmpspanTime.Days.ToString.Length)     'Cut to 10 characters, more for 10 days or more
 
         ' For 5.1234567 s the cut string is "00:00:05.1", which ends as "05.1s". For 2 min 3 s the
         ' result is "02:03" with trailing spaces, since only the seconds branch trims.
@@ -145,11 +145,12 @@ Module mdl_Strings
     ''' </remarks>
     Public Function HtmlSpecialChars(ByVal Text As String, Optional ByVal Decode As Boolean = False) As String
         If Decode = True Then
-            Text = Text.Replace("&amp;", "&")
+            ' "&amp;" is decoded last so that an entity it was part of is not decoded again.
             Text = Text.Replace("&quot;", """")
             Text = Text.Replace("&#039;", "'")
             Text = Text.Replace("&lt;", "<")
             Text = Text.Replace("&gt;", ">")
+            Text = Text.Replace("&amp;", "&")
         Else
             ' "&" is escaped first so that the ampersands in the entities added below are not
             ' escaped again.

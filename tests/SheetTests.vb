@@ -110,6 +110,19 @@ Public Class SheetTests
     End Sub
 
     <Fact>
+    Public Sub LogPageLinksWithNoDateOrNoStatusLineAreSkipped()
+        Dim link As String = "<a href=""http://www.geocaching.com/mark/details.aspx?PID=KK1259"">"
+        Dim dated As String = "<td class=""strong"" height=16>2009-06-20</td>" & vbTab & "<td>"
+        ' A link with no line before it, dated links with no status line before them and a link
+        ' past column 78 with no date cell, each before a whole record.
+        For Each bad As String In {link, dated & New String(" "c, 40) & link, dated & vbNewLine & link, New String(" "c, 80) & link}
+            Call New PrcParseFound(bad & vbNewLine & "<td>Found it</td>" & vbNewLine & dated & vbNewLine & link).Execute()
+            Assert.Equal({"KK1259"}, PID_Found.Cast(Of FoundPID).Select(Function(f) f.PID))
+            Assert.True(CType(PID_Found("KK1259"), FoundPID).Found)
+        Next
+    End Sub
+
+    <Fact>
     Public Sub ReferenceRowsWithPidDistanceAndAzimuthBecomeChildren()
         For Each approx As Boolean In {False, True}
             Run(Sub() NGSGPX.My.MySettings.Default.outUseReferenceApprox = approx)

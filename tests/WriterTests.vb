@@ -23,6 +23,7 @@ Public Class WriterTests
             Assert.Equal(43.040278, CDbl(wpts(0).Attribute("lat")), 6)
             Assert.Equal(-87.9125, CDbl(wpts(0).Attribute("lon")), 6)
             Assert.Equal("B 391", wpts(0).Element(ns + "desc").Value)
+            Assert.Equal({"USC&GS", "USC&GS"}, {wpts(0).Descendants(gc + "owner").Single().Value, wpts(0).Descendants(gc + "finder").First().Value})
             Assert.Contains("KK1259", wpts(0).Element(ns + "url").Value)
             Assert.Equal({"Enable Listing", "Didn't find it", "Found it"}, wpts(0).Descendants(gc + "log").Select(Function(l) l.Element(gc + "type").Value))
             Dim gsak As XElement = wpts(1).Elements().Single(Function(x) x.Name.LocalName = "wptExtension")
