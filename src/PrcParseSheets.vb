@@ -1,7 +1,4 @@
 Imports System.Text.RegularExpressions
-Imports NGS.Utility
-Imports NGS.Setting
-Imports NGS.Geopose
 
 Partial Public Class PrcParseSheets
     Public Event RunFinished(ByVal nextStep As Integer)

@@ -1,5 +1,4 @@
 Option Explicit On
-Imports NGSGPX.clsURLVals
 Imports System.IO
 
 Public Class frm_Settings
