@@ -106,7 +106,7 @@ Public Class PrcParseFound
 
             ' A tab line starts with two letters and four digits, such as DE0424, and its fields
             ' are PID, date, status.
-            If Text.RegularExpressions.Regex.Match(InLines(intC).Substring(0, 6), "^[A-Za-z][A-Za-z][0-9][0-9][0-9][0-9]$").Success AndAlso InLines(intC).Contains(vbTab) Then
+            If Text.RegularExpressions.Regex.Match(InLines(intC).Substring(0, 6), strPIDEx).Success AndAlso InLines(intC).Contains(vbTab) Then
                 Dim LineTokens() As String
                 Dim NewFound As New FoundPID
                 Dim RecDate As DateTime

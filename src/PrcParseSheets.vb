@@ -85,7 +85,7 @@ Partial Public Class PrcParseSheets
 
                 ' Only lines starting with a PID of two letters and four digits belong to a sheet;
                 ' all other lines are dropped.
-                If Regex.Match(aLine.Substring(0, 6), "^[A-Za-z][A-Za-z][0-9][0-9][0-9][0-9]$").Success Then
+                If Regex.Match(aLine.Substring(0, 6), strPIDEx).Success Then
                     Dim linePos As Integer = 0
 
                     ' Lines for the same PID are appended to the current sheet; a new PID first

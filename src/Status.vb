@@ -71,7 +71,7 @@ Public Class PrcParseWrite
         ' timestamp, then min lat, min lon, max lat, max lon. The format yields, for example,
         ' 2020-01-02T03:04:05+01:00.
         IOStream.WriteLine(My.Resources.res_Strings.gpx, strVerString, Has_Children_Text, _
-                           GPXMain.Time.ToString("yyyy-MM-ddTHH:mm:sszzz"), _
+                           GPXMain.Time.ToString(strDateFmt), _
                            GPXMain.MinLat, GPXMain.MinLon, GPXMain.MaxLat, GPXMain.MaxLon)
         Dim WPT_ID As Integer
         WPT_ID = 0
@@ -126,7 +126,7 @@ Public Class PrcParseWrite
         If Not IsNothing(inWPT.EXTGround.Logs) Then
             For J = 1 To inWPT.EXTGround.Logs.Count
                 wpt_log = inWPT.EXTGround.Logs(J)
-                sLog = sLog & String.Format(My.Resources.res_Strings.gpxWptGCLog, wpt_log.ID, wpt_log.Time.ToString("yyyy-MM-ddTHH:mm:sszzz"), wpt_log.Type, wpt_log.FinderID, AddXMLTag(wpt_log.Finder), AddXMLTag(wpt_log.Text))
+                sLog = sLog & String.Format(My.Resources.res_Strings.gpxWptGCLog, wpt_log.ID, wpt_log.Time.ToString(strDateFmt), wpt_log.Type, wpt_log.FinderID, AddXMLTag(wpt_log.Finder), AddXMLTag(wpt_log.Text))
             Next
         End If
 
@@ -143,11 +143,11 @@ Public Class PrcParseWrite
 
         ' Date strings stay empty unless their flag is set, so an unset date is never formatted.
         If inWPT.EXTGsak._Flg_UserFound Then
-            wpt_gsak_string_Time_Foundpart = inWPT.EXTGsak.UserFound.ToString("yyyy-MM-ddTHH:mm:sszzz")
+            wpt_gsak_string_Time_Foundpart = inWPT.EXTGsak.UserFound.ToString(strDateFmt)
         End If
 
         If inWPT.EXTGsak.DNF Then
-            wpt_gsak_string_Time_Notfoundpart = inWPT.EXTGsak.DNFDate.ToString("yyyy-MM-ddTHH:mm:sszzz")
+            wpt_gsak_string_Time_Notfoundpart = inWPT.EXTGsak.DNFDate.ToString(strDateFmt)
         End If
 
         wpt_gsak_string = ""
@@ -159,7 +159,7 @@ Public Class PrcParseWrite
             wpt_gsak_string = String.Format(My.Resources.res_Strings.gpxWptGSAK, "False", "False", inWPT.EXTGsak.DNF, wpt_gsak_string_Time_Notfoundpart, "False", inWPT.EXTGsak.UserData, wpt_gsak_string_Time_Foundpart, inWPT.EXTGsak.FirstToFind, inWPT.EXTGsak.User2, "", inWPT.Name, "", inWPT.EXTGsak.Parent, inWPT.EXTGsak.Child_ByGSAK, inWPT.EXTGsak.Child_Flag, inWPT.EXTGsak.LatBeforeCorrect, inWPT.EXTGsak.LonBeforeCorrect, inWPT.EXTGsak.StateBeforeCorrect)
         End If
 
-        wpt_string = String.Format(My.Resources.res_Strings.gpxWpt, inWPT.Lat, inWPT.Lon, inWPT.Time.ToString("yyyy-MM-ddTHH:mm:sszzz"), inWPT.Name, AddXMLTag(inWPT.Desc), inWPT.URL, inWPT.URLName, inWPT.Sym, inWPT.Type, wpt_gc_string, wpt_gsak_string, inWPT.Ele)
+        wpt_string = String.Format(My.Resources.res_Strings.gpxWpt, inWPT.Lat, inWPT.Lon, inWPT.Time.ToString(strDateFmt), inWPT.Name, AddXMLTag(inWPT.Desc), inWPT.URL, inWPT.URLName, inWPT.Sym, inWPT.Type, wpt_gc_string, wpt_gsak_string, inWPT.Ele)
         Return wpt_string
     End Function
 
