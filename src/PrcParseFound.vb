@@ -88,11 +88,9 @@ Public Class PrcParseFound
 
     Private Sub ProcFoundLines(ByVal InLines() As String)
         Dim Status As New StatusUpdateArgs
-        Dim x As Integer = 0
 
 
-        ' x is always 0, so every line is scanned.
-        For intC As Integer = x To InLines.Length - 1
+        For intC As Integer = 0 To InLines.Length - 1
 
             'Pump Events
             Status = New StatusUpdateArgs
@@ -192,7 +190,7 @@ Public Class PrcParseFound
                 End If
 
 
-                If PID_Found.Contains(NewFound.PID) Then NewFound = CType(PID_Found(NewFound.PID), FoundPID) Else NewFound.PID = NewFound.PID
+                If PID_Found.Contains(NewFound.PID) Then NewFound = CType(PID_Found(NewFound.PID), FoundPID)
 
                 parseSucc = Date.TryParse(FoundNote, RecDate)
                 ' A date with no status line before it is skipped.
@@ -230,12 +228,11 @@ Public Class PrcParseFound
 
 
         ' The count is of distinct PIDs, not of lines read.
-        Dim Str As String = "Found Records: " & CType(PID_Found.Count, String)
         Status = New StatusUpdateArgs
         Status.updFormText = True
 
         Status.updTimeText = True
-        Status.TimeLine = Str
+        Status.TimeLine = "Found Records: " & PID_Found.Count
         Status.Percentage = 10000
         If frm_Status.Ok2Upd Then RaiseEvent RunProgress(Status)
 

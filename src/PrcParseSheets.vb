@@ -176,8 +176,6 @@ Partial Public Class PrcParseSheets
 
         RaiseEvent RunFinished(3)
 
-        Exit Sub
-
     End Sub
 
     Private Function GenerateLogID(ByVal inPID As String) As String

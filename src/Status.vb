@@ -34,8 +34,7 @@ Public Class PrcParseWrite
             If frm_Status.Ok2Upd Then RaiseEvent RunProgress(Status_printing)
         End With
 
-        Dim ret As Boolean
-        ret = WriteFile()
+        WriteFile()
         ' On abort the loaded data is cleared and RunFinished is not raised, so the next step
         ' never starts.
         If frm_Status.Abort_Thread Then
@@ -115,9 +114,7 @@ Public Class PrcParseWrite
 
         Dim wpt_gsak_string As String
         Dim wpt_gsak_string_Time_Foundpart As String = ""
-        Dim wpt_gsak_string_Time_Foundpart_FTFexist As Boolean = False
         Dim wpt_gsak_string_Time_Notfoundpart As String = ""
-        Dim wpt_gsak_string_Time_Notfoundpart_DNFexist As Boolean = False
 
         Dim J As Integer
         Dim wpt_log As GPX_Wpt_GC_Logs

@@ -44,7 +44,7 @@ Public Class frm_Control
 
     Private Sub btnProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProcess.Click
         If Not File.Exists(txbInput.Text) Then
-            MsgBox("Error: The file specified cannot be opened.", CType(MsgBoxStyle.Critical, MsgBoxStyle), "NGS»GPX - Error")
+            MsgBox("Error: The file specified cannot be opened.", MsgBoxStyle.Critical, "NGS»GPX - Error")
             Exit Sub
         End If
 

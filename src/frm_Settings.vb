@@ -54,8 +54,7 @@ Public Class frm_Settings
 
 #Region "Tree Functions"
     Private Sub treeView_AfterSelect(ByVal sender As Object, ByVal e As System.Windows.Forms.TreeViewEventArgs) Handles treeView.AfterSelect
-        Dim tMyNode As TreeNode = e.Node()
-        Dim PageName As String = CStr(tMyNode.Tag)
+        Dim PageName As String = CStr(e.Node.Tag)
         ' The node Tag must equal a page's Name. Renaming a page without updating its node Tag
         ' makes the lookup return Nothing.
         Dim elem_Page As Controls.MultiPanePage = DirectCast(mpPages.Controls(PageName), Controls.MultiPanePage)

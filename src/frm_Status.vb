@@ -129,7 +129,7 @@ Public Class frm_Status
                 ' 5000 fills half the bar and shows "50.0%". A negative value leaves the bar and
                 ' label as they are.
                 Me.barProgress.Value = CInt(Status.Percentage)
-                Me.lblPercent.Text = CDbl(Status.Percentage / 100).ToString("##0.0") & "%"
+                Me.lblPercent.Text = (Status.Percentage / 100).ToString("##0.0") & "%"
             End If
 
             ' None of the text elements change unless updFormText is set; each sub-flag then picks

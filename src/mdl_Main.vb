@@ -101,7 +101,7 @@ Module mdl_Main
             Application.Run(FormStatus)
         Else
             ' Otherwise throw an error message
-            MsgBox("Error: The file specified cannot be opened.", CType(MsgBoxStyle.Critical, MsgBoxStyle), "NGS»GPX - Error")
+            MsgBox("Error: The file specified cannot be opened.", MsgBoxStyle.Critical, "NGS»GPX - Error")
         End If
     End Sub
 
@@ -112,7 +112,7 @@ Module mdl_Main
     ''' </summary>
     Public Function GetFont(ByVal FontResource() As String) As Drawing.Text.PrivateFontCollection
         ' Load the Font from within the Binary Resource
-        Dim asmName As String = Reflection.Assembly.GetExecutingAssembly().GetName().Name.ToString
+        Dim asmName As String = Reflection.Assembly.GetExecutingAssembly().GetName().Name
         Dim fstream As System.IO.Stream
         Dim i As Integer
         Dim fontProvider As New Drawing.Text.PrivateFontCollection
@@ -122,7 +122,7 @@ Module mdl_Main
             ' then throws.
             fstream = System.Reflection.Assembly.GetExecutingAssembly.GetManifestResourceStream(asmName & "." & FontResource(i))
             Dim fontBytes(CInt(fstream.Length)) As Byte
-            fstream.Read(fontBytes, 0, Int(CInt(fstream.Length)))
+            fstream.Read(fontBytes, 0, CInt(fstream.Length))
             fstream.Close()
 
             'Get Pointer to unmanaged memory

@@ -91,8 +91,6 @@ Module mdl_Strings
         '
         '...Returns a string: d HH:mm:ss
 
-        Dim strOut As String = ""
-
         Dim tmpspanTime As TimeSpan = New TimeSpan(TimeDiff)
         Dim tmpstrTime As String = tmpspanTime.ToString
         ' TimeSpan.ToString gives hh:mm:ss, or d.hh:mm:ss with days, plus .fffffff when there is a
@@ -113,9 +111,7 @@ Module mdl_Strings
             End If
         End If
 
-        strOut = tmpstrTime
-
-        Return strOut
+        Return tmpstrTime
     End Function
 
     ''' <summary>
@@ -128,9 +124,7 @@ Module mdl_Strings
         ' Removes everything from a "<" to the next ">", so "a < b and c > d" becomes "a  d", and
         ' a "<" with no later ">" is kept.
         Dim oRegEx As New System.Text.RegularExpressions.Regex("<[^>]*>")
-        Dim strOut As String
-        strOut = oRegEx.Replace(TextWithHTML, "")
-        Return strOut
+        Return oRegEx.Replace(TextWithHTML, "")
     End Function
 
     ''' <summary>
