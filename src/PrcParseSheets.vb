@@ -57,7 +57,7 @@ Partial Public Class PrcParseSheets
 
         Dim Reader As New System.IO.StreamReader(_ReadFile)
 
-        Dim StartBytes As Long = Reader.BaseStream.Length, CurrentByte As Long = Reader.BaseStream.Position
+        Dim TotalBytes As Long = Reader.BaseStream.Length, CurrentByte As Long = Reader.BaseStream.Position
         Dim lastPID As String = ""
         Dim dtUpdate As Date = System.IO.File.GetLastWriteTime(_ReadFile)
 
@@ -131,7 +131,7 @@ Partial Public Class PrcParseSheets
             ' Progress runs from 0 to 10000, hundredths of a percent; 512 of 2048 bytes gives
             ' 2500. The base stream position is read ahead in buffer chunks, so the value moves in
             ' steps.
-            s.Percentage = (CurrentByte / StartBytes) * 10000
+            s.Percentage = (CurrentByte / TotalBytes) * 10000
 
             s.updHeadText = True
             s.TitleLine = "Reading File..."

@@ -22,147 +22,147 @@ Partial Class frm_About
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.lblAbout_1 = New System.Windows.Forms.Label
-        Me.lblAbout_2 = New System.Windows.Forms.Label
-        Me.lblAbout_3 = New System.Windows.Forms.Label
-        Me.lblAbout_9 = New System.Windows.Forms.LinkLabel
-        Me.lblAbout_6 = New System.Windows.Forms.Label
-        Me.lblAbout_8 = New System.Windows.Forms.LinkLabel
-        Me.lblAbout_5 = New System.Windows.Forms.Label
-        Me.lblAbout_7 = New System.Windows.Forms.LinkLabel
-        Me.gpbAbout_1 = New System.Windows.Forms.GroupBox
+        Me.lblTitle = New System.Windows.Forms.Label
+        Me.lblVersion = New System.Windows.Forms.Label
+        Me.lblThanks = New System.Windows.Forms.Label
+        Me.lblHelpLink = New System.Windows.Forms.LinkLabel
+        Me.lblHelp = New System.Windows.Forms.Label
+        Me.lblSiteLink = New System.Windows.Forms.LinkLabel
+        Me.lblSite = New System.Windows.Forms.Label
+        Me.lblAuthor = New System.Windows.Forms.LinkLabel
+        Me.gpbSeparator = New System.Windows.Forms.GroupBox
         Me.SuspendLayout()
         '
-        'lblAbout_1
+        'lblTitle
         '
-        Me.lblAbout_1.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_1.Font = New System.Drawing.Font("Arial", 26.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
-        Me.lblAbout_1.Location = New System.Drawing.Point(12, 10)
-        Me.lblAbout_1.Name = "lblAbout_1"
-        Me.lblAbout_1.Size = New System.Drawing.Size(375, 34)
-        Me.lblAbout_1.TabIndex = 0
-        Me.lblAbout_1.Text = "NGS»GPX"
-        Me.lblAbout_1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.lblTitle.BackColor = System.Drawing.Color.Transparent
+        Me.lblTitle.Font = New System.Drawing.Font("Arial", 26.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Pixel, CType(0, Byte))
+        Me.lblTitle.Location = New System.Drawing.Point(12, 10)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(375, 34)
+        Me.lblTitle.TabIndex = 0
+        Me.lblTitle.Text = "NGS»GPX"
+        Me.lblTitle.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'lblAbout_2
+        'lblVersion
         '
-        Me.lblAbout_2.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_2.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout_2.Location = New System.Drawing.Point(272, 24)
-        Me.lblAbout_2.Name = "lblAbout_2"
-        Me.lblAbout_2.Size = New System.Drawing.Size(105, 14)
-        Me.lblAbout_2.TabIndex = 1
-        Me.lblAbout_2.Text = "v2.0.0"
-        Me.lblAbout_2.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.lblVersion.BackColor = System.Drawing.Color.Transparent
+        Me.lblVersion.Font = New System.Drawing.Font("Arial", 9.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblVersion.Location = New System.Drawing.Point(272, 24)
+        Me.lblVersion.Name = "lblVersion"
+        Me.lblVersion.Size = New System.Drawing.Size(105, 14)
+        Me.lblVersion.TabIndex = 1
+        Me.lblVersion.Text = "v2.0.0"
+        Me.lblVersion.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'lblAbout_3
+        'lblThanks
         '
-        Me.lblAbout_3.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_3.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.lblAbout_3.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout_3.Location = New System.Drawing.Point(0, 218)
-        Me.lblAbout_3.Name = "lblAbout_3"
-        Me.lblAbout_3.Padding = New System.Windows.Forms.Padding(5, 0, 5, 5)
-        Me.lblAbout_3.Size = New System.Drawing.Size(399, 49)
-        Me.lblAbout_3.TabIndex = 2
-        Me.lblAbout_3.Text = "Special Thanks:"
-        Me.lblAbout_3.UseMnemonic = False
+        Me.lblThanks.BackColor = System.Drawing.Color.Transparent
+        Me.lblThanks.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.lblThanks.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblThanks.Location = New System.Drawing.Point(0, 218)
+        Me.lblThanks.Name = "lblThanks"
+        Me.lblThanks.Padding = New System.Windows.Forms.Padding(5, 0, 5, 5)
+        Me.lblThanks.Size = New System.Drawing.Size(399, 49)
+        Me.lblThanks.TabIndex = 2
+        Me.lblThanks.Text = "Special Thanks:"
+        Me.lblThanks.UseMnemonic = False
         '
-        'lblAbout_9
+        'lblHelpLink
         '
-        Me.lblAbout_9.ActiveLinkColor = System.Drawing.Color.DarkGreen
-        Me.lblAbout_9.AutoSize = True
-        Me.lblAbout_9.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_9.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout_9.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
-        Me.lblAbout_9.LinkColor = System.Drawing.Color.MidnightBlue
-        Me.lblAbout_9.Location = New System.Drawing.Point(111, 120)
-        Me.lblAbout_9.Name = "lblAbout_9"
-        Me.lblAbout_9.Size = New System.Drawing.Size(207, 16)
-        Me.lblAbout_9.TabIndex = 8
-        Me.lblAbout_9.TabStop = True
-        Me.lblAbout_9.Text = "http://www.benchmarktool.example/help"
-        Me.lblAbout_9.VisitedLinkColor = System.Drawing.Color.Indigo
+        Me.lblHelpLink.ActiveLinkColor = System.Drawing.Color.DarkGreen
+        Me.lblHelpLink.AutoSize = True
+        Me.lblHelpLink.BackColor = System.Drawing.Color.Transparent
+        Me.lblHelpLink.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblHelpLink.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
+        Me.lblHelpLink.LinkColor = System.Drawing.Color.MidnightBlue
+        Me.lblHelpLink.Location = New System.Drawing.Point(111, 120)
+        Me.lblHelpLink.Name = "lblHelpLink"
+        Me.lblHelpLink.Size = New System.Drawing.Size(207, 16)
+        Me.lblHelpLink.TabIndex = 8
+        Me.lblHelpLink.TabStop = True
+        Me.lblHelpLink.Text = "http://www.benchmarktool.example/help"
+        Me.lblHelpLink.VisitedLinkColor = System.Drawing.Color.Indigo
         '
-        'lblAbout_6
+        'lblHelp
         '
-        Me.lblAbout_6.AutoSize = True
-        Me.lblAbout_6.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_6.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout_6.Location = New System.Drawing.Point(12, 120)
-        Me.lblAbout_6.Margin = New System.Windows.Forms.Padding(3)
-        Me.lblAbout_6.Name = "lblAbout_6"
-        Me.lblAbout_6.Size = New System.Drawing.Size(87, 16)
-        Me.lblAbout_6.TabIndex = 5
-        Me.lblAbout_6.Text = "Online Help:"
+        Me.lblHelp.AutoSize = True
+        Me.lblHelp.BackColor = System.Drawing.Color.Transparent
+        Me.lblHelp.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblHelp.Location = New System.Drawing.Point(12, 120)
+        Me.lblHelp.Margin = New System.Windows.Forms.Padding(3)
+        Me.lblHelp.Name = "lblHelp"
+        Me.lblHelp.Size = New System.Drawing.Size(87, 16)
+        Me.lblHelp.TabIndex = 5
+        Me.lblHelp.Text = "Online Help:"
         '
-        'lblAbout_8
+        'lblSiteLink
         '
-        Me.lblAbout_8.ActiveLinkColor = System.Drawing.Color.DarkGreen
-        Me.lblAbout_8.AutoSize = True
-        Me.lblAbout_8.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_8.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout_8.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
-        Me.lblAbout_8.LinkColor = System.Drawing.Color.MidnightBlue
-        Me.lblAbout_8.Location = New System.Drawing.Point(111, 96)
-        Me.lblAbout_8.Name = "lblAbout_8"
-        Me.lblAbout_8.Size = New System.Drawing.Size(179, 16)
-        Me.lblAbout_8.TabIndex = 7
-        Me.lblAbout_8.TabStop = True
-        Me.lblAbout_8.Text = "http://www.benchmarktool.example/"
-        Me.lblAbout_8.VisitedLinkColor = System.Drawing.Color.Indigo
+        Me.lblSiteLink.ActiveLinkColor = System.Drawing.Color.DarkGreen
+        Me.lblSiteLink.AutoSize = True
+        Me.lblSiteLink.BackColor = System.Drawing.Color.Transparent
+        Me.lblSiteLink.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSiteLink.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
+        Me.lblSiteLink.LinkColor = System.Drawing.Color.MidnightBlue
+        Me.lblSiteLink.Location = New System.Drawing.Point(111, 96)
+        Me.lblSiteLink.Name = "lblSiteLink"
+        Me.lblSiteLink.Size = New System.Drawing.Size(179, 16)
+        Me.lblSiteLink.TabIndex = 7
+        Me.lblSiteLink.TabStop = True
+        Me.lblSiteLink.Text = "http://www.benchmarktool.example/"
+        Me.lblSiteLink.VisitedLinkColor = System.Drawing.Color.Indigo
         '
-        'lblAbout_5
+        'lblSite
         '
-        Me.lblAbout_5.AutoSize = True
-        Me.lblAbout_5.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_5.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout_5.Location = New System.Drawing.Point(12, 96)
-        Me.lblAbout_5.Margin = New System.Windows.Forms.Padding(3)
-        Me.lblAbout_5.Name = "lblAbout_5"
-        Me.lblAbout_5.Size = New System.Drawing.Size(83, 16)
-        Me.lblAbout_5.TabIndex = 4
-        Me.lblAbout_5.Text = "Online Site:"
+        Me.lblSite.AutoSize = True
+        Me.lblSite.BackColor = System.Drawing.Color.Transparent
+        Me.lblSite.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblSite.Location = New System.Drawing.Point(12, 96)
+        Me.lblSite.Margin = New System.Windows.Forms.Padding(3)
+        Me.lblSite.Name = "lblSite"
+        Me.lblSite.Size = New System.Drawing.Size(83, 16)
+        Me.lblSite.TabIndex = 4
+        Me.lblSite.Text = "Online Site:"
         '
-        'lblAbout_7
+        'lblAuthor
         '
-        Me.lblAbout_7.ActiveLinkColor = System.Drawing.Color.DarkGreen
-        Me.lblAbout_7.AutoSize = True
-        Me.lblAbout_7.BackColor = System.Drawing.Color.Transparent
-        Me.lblAbout_7.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAbout_7.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
-        Me.lblAbout_7.LinkColor = System.Drawing.Color.MidnightBlue
-        Me.lblAbout_7.Location = New System.Drawing.Point(12, 45)
-        Me.lblAbout_7.Name = "lblAbout_7"
-        Me.lblAbout_7.Size = New System.Drawing.Size(138, 16)
-        Me.lblAbout_7.TabIndex = 6
-        Me.lblAbout_7.TabStop = True
-        Me.lblAbout_7.Text = "Jane ""Pathfinder"" Doe"
-        Me.lblAbout_7.VisitedLinkColor = System.Drawing.Color.Indigo
+        Me.lblAuthor.ActiveLinkColor = System.Drawing.Color.DarkGreen
+        Me.lblAuthor.AutoSize = True
+        Me.lblAuthor.BackColor = System.Drawing.Color.Transparent
+        Me.lblAuthor.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAuthor.LinkBehavior = System.Windows.Forms.LinkBehavior.NeverUnderline
+        Me.lblAuthor.LinkColor = System.Drawing.Color.MidnightBlue
+        Me.lblAuthor.Location = New System.Drawing.Point(12, 45)
+        Me.lblAuthor.Name = "lblAuthor"
+        Me.lblAuthor.Size = New System.Drawing.Size(138, 16)
+        Me.lblAuthor.TabIndex = 6
+        Me.lblAuthor.TabStop = True
+        Me.lblAuthor.Text = "Jane ""Pathfinder"" Doe"
+        Me.lblAuthor.VisitedLinkColor = System.Drawing.Color.Indigo
         '
-        'gpbAbout_1
+        'gpbSeparator
         '
-        Me.gpbAbout_1.BackColor = System.Drawing.Color.Transparent
-        Me.gpbAbout_1.Location = New System.Drawing.Point(12, 207)
-        Me.gpbAbout_1.Name = "gpbAbout_1"
-        Me.gpbAbout_1.Size = New System.Drawing.Size(375, 8)
-        Me.gpbAbout_1.TabIndex = 9
-        Me.gpbAbout_1.TabStop = False
+        Me.gpbSeparator.BackColor = System.Drawing.Color.Transparent
+        Me.gpbSeparator.Location = New System.Drawing.Point(12, 207)
+        Me.gpbSeparator.Name = "gpbSeparator"
+        Me.gpbSeparator.Size = New System.Drawing.Size(375, 8)
+        Me.gpbSeparator.TabIndex = 9
+        Me.gpbSeparator.TabStop = False
         '
         'frm_About
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 14.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(399, 267)
-        Me.Controls.Add(Me.gpbAbout_1)
-        Me.Controls.Add(Me.lblAbout_9)
-        Me.Controls.Add(Me.lblAbout_8)
-        Me.Controls.Add(Me.lblAbout_7)
-        Me.Controls.Add(Me.lblAbout_6)
-        Me.Controls.Add(Me.lblAbout_5)
-        Me.Controls.Add(Me.lblAbout_3)
-        Me.Controls.Add(Me.lblAbout_2)
-        Me.Controls.Add(Me.lblAbout_1)
+        Me.Controls.Add(Me.gpbSeparator)
+        Me.Controls.Add(Me.lblHelpLink)
+        Me.Controls.Add(Me.lblSiteLink)
+        Me.Controls.Add(Me.lblAuthor)
+        Me.Controls.Add(Me.lblHelp)
+        Me.Controls.Add(Me.lblSite)
+        Me.Controls.Add(Me.lblThanks)
+        Me.Controls.Add(Me.lblVersion)
+        Me.Controls.Add(Me.lblTitle)
         Me.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.Icon = My.Resources.res_Icons.icoProgram
@@ -173,13 +173,13 @@ Partial Class frm_About
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents lblAbout_1 As System.Windows.Forms.Label
-    Friend WithEvents lblAbout_2 As System.Windows.Forms.Label
-    Friend WithEvents lblAbout_3 As System.Windows.Forms.Label
-    Friend WithEvents lblAbout_9 As System.Windows.Forms.LinkLabel
-    Friend WithEvents lblAbout_6 As System.Windows.Forms.Label
-    Friend WithEvents lblAbout_8 As System.Windows.Forms.LinkLabel
-    Friend WithEvents lblAbout_5 As System.Windows.Forms.Label
-    Friend WithEvents lblAbout_7 As System.Windows.Forms.LinkLabel
-    Friend WithEvents gpbAbout_1 As System.Windows.Forms.GroupBox
+    Friend WithEvents lblTitle As System.Windows.Forms.Label
+    Friend WithEvents lblVersion As System.Windows.Forms.Label
+    Friend WithEvents lblThanks As System.Windows.Forms.Label
+    Friend WithEvents lblHelpLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblHelp As System.Windows.Forms.Label
+    Friend WithEvents lblSiteLink As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblSite As System.Windows.Forms.Label
+    Friend WithEvents lblAuthor As System.Windows.Forms.LinkLabel
+    Friend WithEvents gpbSeparator As System.Windows.Forms.GroupBox
 End Class

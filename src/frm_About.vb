@@ -15,20 +15,20 @@ Public Class frm_About
     Private Sub frm_About_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
         ' Display file version.
-        lblAbout_2.Text = "v" & FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly().Location).FileVersion
-        lblAbout_3.Text = "Special Thanks to Alex, author of GSAK and all the Benchmark hunters on the GSAK forums."
+        lblVersion.Text = "v" & FileVersionInfo.GetVersionInfo(System.Reflection.Assembly.GetExecutingAssembly().Location).FileVersion
+        lblThanks.Text = "Special Thanks to Alex, author of GSAK and all the Benchmark hunters on the GSAK forums."
 
         ' Remove the link labels in the text strings
         ' and create new hyperlinks in the LinkLabels. 
-        lblAbout_7.Links.Clear()
+        lblAuthor.Links.Clear()
         ' Links span the whole current text, so changing the text later leaves them misaligned.
-        lblAbout_7.Links.Add(0, lblAbout_7.Text.Length, "mailto:jane.doe@benchmarktool.example")
+        lblAuthor.Links.Add(0, lblAuthor.Text.Length, "mailto:jane.doe@benchmarktool.example")
 
-        lblAbout_8.Links.Clear()
-        lblAbout_8.Links.Add(0, lblAbout_8.Text.Length, "http://www.benchmarktool.example")
+        lblSiteLink.Links.Clear()
+        lblSiteLink.Links.Add(0, lblSiteLink.Text.Length, "http://www.benchmarktool.example")
 
-        lblAbout_9.Links.Clear()
-        lblAbout_9.Links.Add(0, lblAbout_9.Text.Length, "http://www.benchmarktool.example/help")
+        lblHelpLink.Links.Clear()
+        lblHelpLink.Links.Add(0, lblHelpLink.Text.Length, "http://www.benchmarktool.example/help")
 
 
     End Sub
@@ -37,7 +37,7 @@ Public Class frm_About
     ''' Shared by all three links, so each label must keep exactly one link at index 0 whose target
     ''' the shell can open.
     ''' </summary>
-    Private Sub lblAbout_8_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAbout_7.LinkClicked, lblAbout_8.LinkClicked, lblAbout_9.LinkClicked
+    Private Sub lblLink_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAuthor.LinkClicked, lblSiteLink.LinkClicked, lblHelpLink.LinkClicked
 
         ' Mark the link of the LinkLabel as visited.
         CType(sender, System.Windows.Forms.LinkLabel).Links(0).Visited = True

@@ -53,9 +53,9 @@ Partial Class frm_Settings
         Me.lblID3 = New System.Windows.Forms.Label
         Me.grpPrcInputStationRecoveries = New System.Windows.Forms.GroupBox
         Me.chkPrcIn_MarkFTF = New System.Windows.Forms.CheckBox
-        Me.Label2 = New System.Windows.Forms.Label
+        Me.lblGCUserID = New System.Windows.Forms.Label
         Me.txbPrcIn_GCUserID = New System.Windows.Forms.MaskedTextBox
-        Me.Label3 = New System.Windows.Forms.Label
+        Me.lblGCUserName = New System.Windows.Forms.Label
         Me.txbPrcIn_GCUserName = New System.Windows.Forms.TextBox
         Me.txbPrcIn_NGSInitials = New System.Windows.Forms.TextBox
         Me.chkPrcIn_UseNGSInitials = New System.Windows.Forms.CheckBox
@@ -420,9 +420,9 @@ Partial Class frm_Settings
         Me.grpPrcInputStationRecoveries.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
                     Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.grpPrcInputStationRecoveries.Controls.Add(Me.chkPrcIn_MarkFTF)
-        Me.grpPrcInputStationRecoveries.Controls.Add(Me.Label2)
+        Me.grpPrcInputStationRecoveries.Controls.Add(Me.lblGCUserID)
         Me.grpPrcInputStationRecoveries.Controls.Add(Me.txbPrcIn_GCUserID)
-        Me.grpPrcInputStationRecoveries.Controls.Add(Me.Label3)
+        Me.grpPrcInputStationRecoveries.Controls.Add(Me.lblGCUserName)
         Me.grpPrcInputStationRecoveries.Controls.Add(Me.txbPrcIn_GCUserName)
         Me.grpPrcInputStationRecoveries.Controls.Add(Me.txbPrcIn_NGSInitials)
         Me.grpPrcInputStationRecoveries.Controls.Add(Me.chkPrcIn_UseNGSInitials)
@@ -447,15 +447,15 @@ Partial Class frm_Settings
         Me.chkPrcIn_MarkFTF.Text = "Mark Station as ""FTF"" if Previous Recovery was DNF"
         Me.chkPrcIn_MarkFTF.UseVisualStyleBackColor = True
         '
-        'Label2
+        'lblGCUserID
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.Location = New System.Drawing.Point(18, 72)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(87, 13)
-        Me.Label2.TabIndex = 15
-        Me.Label2.Text = "GC.com User ID:"
+        Me.lblGCUserID.AutoSize = True
+        Me.lblGCUserID.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGCUserID.Location = New System.Drawing.Point(18, 72)
+        Me.lblGCUserID.Name = "lblGCUserID"
+        Me.lblGCUserID.Size = New System.Drawing.Size(87, 13)
+        Me.lblGCUserID.TabIndex = 15
+        Me.lblGCUserID.Text = "GC.com User ID:"
         '
         'txbPrcIn_GCUserID
         '
@@ -473,15 +473,15 @@ Partial Class frm_Settings
         Me.txbPrcIn_GCUserID.Size = New System.Drawing.Size(306, 20)
         Me.txbPrcIn_GCUserID.TabIndex = 16
         '
-        'Label3
+        'lblGCUserName
         '
-        Me.Label3.AutoSize = True
-        Me.Label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label3.Location = New System.Drawing.Point(18, 43)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(104, 13)
-        Me.Label3.TabIndex = 14
-        Me.Label3.Text = "GC.com User Name:"
+        Me.lblGCUserName.AutoSize = True
+        Me.lblGCUserName.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblGCUserName.Location = New System.Drawing.Point(18, 43)
+        Me.lblGCUserName.Name = "lblGCUserName"
+        Me.lblGCUserName.Size = New System.Drawing.Size(104, 13)
+        Me.lblGCUserName.TabIndex = 14
+        Me.lblGCUserName.Text = "GC.com User Name:"
         '
         'txbPrcIn_GCUserName
         '
@@ -1352,9 +1352,9 @@ Partial Class frm_Settings
     Friend WithEvents chkPrcIn_TransNonPub As System.Windows.Forms.CheckBox
     Friend WithEvents chkPrcIn_DBDate As System.Windows.Forms.CheckBox
     Friend WithEvents chkPrcIn_MarkFTF As System.Windows.Forms.CheckBox
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents lblGCUserID As System.Windows.Forms.Label
     Friend WithEvents txbPrcIn_GCUserID As System.Windows.Forms.MaskedTextBox
-    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents lblGCUserName As System.Windows.Forms.Label
     Friend WithEvents txbPrcIn_GCUserName As System.Windows.Forms.TextBox
     Friend WithEvents txbPrcIn_NGSInitials As System.Windows.Forms.TextBox
     Friend WithEvents chkPrcIn_UseNGSInitials As System.Windows.Forms.CheckBox
