@@ -186,8 +186,7 @@ Partial Public Class PrcParseSheets
             s2 = CChar(inPID.Substring(1, 1))
 
             ' The two letters become a number from 0 to 675, followed by the four digits, so
-            ' "AB1234" gives 1 * 26 + 1... no: (0 * 26 + 1) = 1, giving "11234". The formula
-            ' assumes uppercase A to Z.
+            ' "AB1234" gives 0 * 26 + 1 = 1, then "11234". The formula assumes uppercase A to Z.
             strReturn = ((Asc(s1) - Asc("A")) * 26 + (Asc(s2) - Asc("A"))).ToString & inPID.Substring(2)
         Else
             ' Any PID that is not exactly six characters gets "-1".
